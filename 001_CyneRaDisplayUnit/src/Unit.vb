@@ -58,7 +58,7 @@ Public Class Unit
     Dim _maximum As Double
     Dim _accelerationMethod As MotionType
     Dim _faceType As GaugeFaceType
-    Dim _showValue As Boolean
+    Dim _showValue As Boolean = True
     Dim _redline As RedlineStyle
     Dim _redlineValue As Double
     Dim _isRedlined As Boolean
@@ -364,13 +364,13 @@ Public Class Unit
         RaiseEvent GotFocus(Me, e)
         Me.Invalidate()
     End Sub
-    Private Sub Unit_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
+    Private Sub Unit_GotFocus(sender As Object, e As EventArgs) Handles MyBase.GotFocus
         _hasfocus = True
         OnGotFocus(Me, EventArgs.Empty)
     End Sub
     Private Sub Unit_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
     End Sub
-    Private Sub Unit_LostFocus(sender As Object, e As EventArgs) Handles Me.LostFocus
+    Private Sub Unit_LostFocus(sender As Object, e As EventArgs) Handles MyBase.LostFocus
         _hasfocus = False
         OnLostFocus(Me, EventArgs.Empty)
     End Sub

@@ -136,10 +136,10 @@ Partial Class Form2
     'Unit1
     '
     Me.Unit1.Acceleration = 2.0R
-    Me.Unit1.AccelerationMethod = CyneRa.DisplayUnit.Unit.MotionTypes.Cos4Th2
-    Me.Unit1.AlertLight = CyneRa.DisplayUnit.Unit.AlertLightStyles.On
+    Me.Unit1.AccelerationMethod = CyneRa.DisplayUnit.MotionType.Increasing
+    Me.Unit1.AlertLight = CyneRa.DisplayUnit.AlertLightStyle.AlertLightOn
     Me.Unit1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-    Me.Unit1.FaceType = CyneRa.DisplayUnit.Unit.GuageFaceType.AntiqueSteampunk
+    Me.Unit1.FaceType = CyneRa.DisplayUnit.GaugeFaceType.Black
     Me.Unit1.Location = New System.Drawing.Point(12, 38)
     Me.Unit1.Maximum = 219.0R
     Me.Unit1.Minimum = 0.0R

@@ -32,10 +32,10 @@ Partial Class FormCPU
         'Unit1
         '
         Me.Unit1.Acceleration = 0.0!
-        Me.Unit1.AccelerationMethod = CyneRa.DisplayUnit.Unit.MotionTypes.Linear
-        Me.Unit1.AlertLight = CyneRa.DisplayUnit.Unit.AlertLightStyles.Off
+        Me.Unit1.AccelerationMethod = CyneRa.DisplayUnit.MotionType.SteadyAndAverage
+        Me.Unit1.AlertLight = CyneRa.DisplayUnit.AlertLightStyle.AlertLightOff
         Me.Unit1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Unit1.FaceType = CyneRa.DisplayUnit.Unit.GuageFaceType.Normal
+        Me.Unit1.FaceType = CyneRa.DisplayUnit.GaugeFaceType.White
         Me.Unit1.Location = New System.Drawing.Point(12, 12)
         Me.Unit1.Maximum = 100.0R
         Me.Unit1.Minimum = 0.0R
@@ -54,10 +54,10 @@ Partial Class FormCPU
         'Unit2
         '
         Me.Unit2.Acceleration = -0.66R
-        Me.Unit2.AccelerationMethod = CyneRa.DisplayUnit.Unit.MotionTypes.Cos4Th4
-        Me.Unit2.AlertLight = CyneRa.DisplayUnit.Unit.AlertLightStyles.Off
+        Me.Unit2.AccelerationMethod = CyneRa.DisplayUnit.MotionType.Decreasing
+        Me.Unit2.AlertLight = CyneRa.DisplayUnit.AlertLightStyle.AlertLightOff
         Me.Unit2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Unit2.FaceType = CyneRa.DisplayUnit.Unit.GuageFaceType.Normal
+        Me.Unit2.FaceType = CyneRa.DisplayUnit.GaugeFaceType.White
         Me.Unit2.Location = New System.Drawing.Point(125, 12)
         Me.Unit2.Maximum = 100.0R
         Me.Unit2.Minimum = 0.0R
@@ -71,10 +71,10 @@ Partial Class FormCPU
         'Unit3
         '
         Me.Unit3.Acceleration = -0.66R
-        Me.Unit3.AccelerationMethod = CyneRa.DisplayUnit.Unit.MotionTypes.Cos4Th4
-        Me.Unit3.AlertLight = CyneRa.DisplayUnit.Unit.AlertLightStyles.Off
+        Me.Unit3.AccelerationMethod = CyneRa.DisplayUnit.MotionType.Decreasing
+        Me.Unit3.AlertLight = CyneRa.DisplayUnit.AlertLightStyle.AlertLightOff
         Me.Unit3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Unit3.FaceType = CyneRa.DisplayUnit.Unit.GuageFaceType.Normal
+        Me.Unit3.FaceType = CyneRa.DisplayUnit.GaugeFaceType.White
         Me.Unit3.Location = New System.Drawing.Point(236, 12)
         Me.Unit3.Maximum = 100.0R
         Me.Unit3.Minimum = 0.0R
