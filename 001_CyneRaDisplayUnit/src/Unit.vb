@@ -287,7 +287,7 @@ Public Class Unit
                 If value <= _maximum Then
                     If value >= _minimum Then
                         _redlineValue = value
-                        If value >= _value Then
+                        If _value >= value Then
                             OnRedLined(EventArgs.Empty)
                         Else
                             _isRedlined = False

@@ -45,7 +45,7 @@ Public Class Form2
   End Sub
 
   Private Sub CPUUsageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPUUsageToolStripMenuItem.Click
-    Dim cpuForm As New FormCPU
+    Dim cpuForm As FormCPU = My.Forms.FormCPU
     cpuForm.Show(Me)
   End Sub
 
