@@ -26,8 +26,8 @@ Public Class ProgramTests
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim numeric = Find(Of NumericUpDown)(form, "NumericUpDown1")
-            Dim steps = 0
-            AddHandler gauge.ValueChanged, Sub() If numeric.Value = CDec(gauge.Value) Then steps += 1
+            Dim missed = 0
+            AddHandler gauge.ValueChanged, Sub() If numeric.Value <> CDec(gauge.Value) Then missed += 1
             Raise(gauge, "OnClick")
             Dim text = Find(Of Label)(form, "Label1").Text
             Assert.StartsWith("Accel 2: ", text)
@@ -35,7 +35,7 @@ Public Class ProgramTests
             Assert.InRange(target, 1.0, 218.0)
             Assert.True(Pump(Function() gauge.Value = target))
             Assert.Equal(CDec(target), numeric.Value)
-            Assert.True(steps > 1)
+            Assert.Equal(0, missed)
         End Using
     End Sub
 

@@ -10,7 +10,10 @@ Public Class UnitTests
 
     Private Shared Function FacesSeen(gauge As Unit, seconds As Double) As HashSet(Of Integer)
         Dim seen As New HashSet(Of Integer)
-        Pump(Function() seen.Add(PixelAt(gauge, 10, 70)) AndAlso False, seconds)
+        Pump(Function()
+                 seen.Add(PixelAt(gauge, 10, 70))
+                 Return False
+             End Function, seconds)
         Return seen
     End Function
 
