@@ -75,7 +75,7 @@ Public Class ProgramTests
             Dim load As New Threading.Thread(Sub()
                                                  While busy
                                                  End While
-                                             End Sub)
+                                             End Sub) With {.IsBackground = True}
             load.Start()
             Try
                 Assert.True(Pump(Function() unit3.Value > 0 AndAlso unit1.Value = unit3.Value AndAlso unit2.Value = unit3.Value, 30))
