@@ -93,6 +93,16 @@ Public Class UnitTests
             Assert.True(Pump(Function() gauge.Value = 30))
             gauge.AccelerateTo(220)
             Assert.False(Pump(Function() gauge.Value <> 30, 0.5))
+            ' BellCurve: the acceleration grows up to the midpoint of a move, then shrinks, either way.
+            gauge.AccelerationMethod = MotionType.BellCurve
+            Dim seen As New List(Of Double)
+            AddHandler gauge.ValueChanged, Sub(s, e) seen.Add(gauge.Acceleration)
+            For Each target In {200.0, 20.0}
+                seen.Clear()
+                gauge.AccelerateTo(target)
+                Assert.True(Pump(Function() gauge.Value = target))
+                Assert.True(seen.First() > 0.1 AndAlso seen.Last() < seen.Max(), String.Join(" ", seen))
+            Next
         End Using
     End Sub
 

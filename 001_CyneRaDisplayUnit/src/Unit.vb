@@ -409,6 +409,7 @@ Public Class Unit
         Dim Center As New PointF(39, 39)
         PathMatrix.RotateAt(degree, Center)
         Path.Transform(PathMatrix)
+        PathMatrix.Dispose()
 
         Dim redLineThickness As Integer
         Dim redPen As Pen
@@ -435,18 +436,23 @@ Public Class Unit
             Else
                 e.Graphics.DrawArc(redPen, 22, 22, 40, 40, startAngle, 10)
             End If
+            redPen.Dispose()
         End If
 
         Dim EndRotation As New Pen(Color.Blue, 3)
         e.Graphics.DrawPath(EndRotation, Path)
+        EndRotation.Dispose()
+        Path.Dispose()
         If _hasfocus = True Then
             If _faceType = GaugeFaceType.NewAge Then
                 Dim BlueDot As New Pen(Color.Blue, 1)
                 ' 79 rather than 80 keeps the one pixel outline inside the 80x80 client area.
                 e.Graphics.DrawRectangle(BlueDot, 0, 0, 79, 79)
+                BlueDot.Dispose()
             Else
                 Dim WhiteDot As New Pen(Color.White, 1)
                 e.Graphics.DrawRectangle(WhiteDot, 0, 0, 79, 79)
+                WhiteDot.Dispose()
             End If
         End If
         ' Convert.ToInt32 rounds to nearest with ties to even, so 2.5 shows 2 and 3.5 shows 4.
@@ -470,13 +476,13 @@ Public Class Unit
                 Select Case _accelerationMethod
                     Case MotionType.BellCurve
                         If d > 0 Then
-                            If _value > dblHalfWay / 2 Then
+                            If _value > dblHalfWay Then
                                 _acceleration *= 0.5
                             Else
                                 _acceleration *= 1.5
                             End If
                         Else
-                            If _value < dblHalfWay / 2 Then
+                            If _value > dblHalfWay Then
                                 _acceleration *= 1.5
                             Else
                                 _acceleration *= 0.5
@@ -602,7 +608,7 @@ Public Class Unit
                 Else
                     d = 1
                     If _accelerationMethod = MotionType.BellCurve Then
-                        dblHalfWay = _value - ((NewValue - _value) / 2)
+                        dblHalfWay = _value + ((NewValue - _value) / 2)
                     End If
                 End If
                 dblTarget = NewValue

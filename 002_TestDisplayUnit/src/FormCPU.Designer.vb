@@ -2,12 +2,13 @@
 Partial Class FormCPU
     Inherits System.Windows.Forms.Form
 
-    'Form overrides dispose to clean up the component list.
+    'Form overrides dispose to clean up the component list and the performance counter.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                m_PerformanceCounter.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
