@@ -6,7 +6,7 @@ Imports Xunit
 
 Public Class ProgramTests
     <Fact>
-    Public Sub P1_StartShowsTheGaugeAsDesigned()
+    Public Sub StartShowsTheGaugeAsDesigned()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Assert.Equal(0.0, gauge.Minimum)
@@ -22,7 +22,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P2_ClickAcceleratesToARandomTargetShownInLabel1()
+    Public Sub ClickAcceleratesToARandomTargetShownInLabel1()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim numeric = Find(Of NumericUpDown)(form, "NumericUpDown1")
@@ -40,7 +40,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P3_DoubleClickAcceleratesTo10()
+    Public Sub DoubleClickAcceleratesTo10()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Raise(gauge, "OnDoubleClick")
@@ -49,7 +49,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P4_RangeEditsReachNumericUpDownAndABadValueIsRefused()
+    Public Sub RangeEditsReachNumericUpDownAndABadValueIsRefused()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim numeric = Find(Of NumericUpDown)(form, "NumericUpDown1")
@@ -63,7 +63,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P5_CpuUsageOpensTopMostGaugesReadingTheCpuCounter()
+    Public Sub CpuUsageOpensTopMostGaugesReadingTheCpuCounter()
         Using form = ShownForm2()
             MenuItem(form, "FileToolStripMenuItem", "CPUUsageToolStripMenuItem").PerformClick()
             Dim cpu = Application.OpenForms.OfType(Of FormCPU).Single()
@@ -88,7 +88,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P6_AboutShowsTheApplicationsDetailsAndOkClosesIt()
+    Public Sub AboutShowsTheApplicationsDetailsAndOkClosesIt()
         Using form = ShownForm2()
             Dim title = "", version = "", closed = False
             Dim timer As New Timer With {.Interval = 200, .Enabled = True}
@@ -112,7 +112,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub P7_ExitClosesForm2AndTheCpuWindow()
+    Public Sub ExitClosesForm2AndTheCpuWindow()
         Dim form = ShownForm2()
         MenuItem(form, "FileToolStripMenuItem", "CPUUsageToolStripMenuItem").PerformClick()
         Dim cpu = Application.OpenForms.OfType(Of FormCPU).Single()

@@ -18,7 +18,7 @@ Public Class UnitTests
     End Function
 
     <Fact>
-    Public Sub L1_NeedleAngleFollowsTheValueAndTheReadoutRoundsIt()
+    Public Sub NeedleAngleFollowsTheValueAndTheReadoutRoundsIt()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             ' Halfway along the needle: at -20 degrees (Minimum) and at 120 degrees (Maximum).
@@ -34,7 +34,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L2_RangeSettersRaiseTheirErrors()
+    Public Sub RangeSettersRaiseTheirErrors()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             gauge.Value = 50
@@ -51,7 +51,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L2_RedlineValueIsPulledIntoANarrowedRange()
+    Public Sub RedlineValueIsPulledIntoANarrowedRange()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             gauge.Value = 50
@@ -65,7 +65,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L2_RedLinedAtOrAboveRedlineValueOnly()
+    Public Sub RedLinedAtOrAboveRedlineValueOnly()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim raised = 0
@@ -84,7 +84,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L3_AccelerateToEndsOnTheTargetAndIgnoresOneOutOfRange()
+    Public Sub AccelerateToEndsOnTheTargetAndIgnoresOneOutOfRange()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             gauge.AccelerateTo(150)
@@ -107,7 +107,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L3_CustomKeepsItsSpeedsWhileAPresetResetsThem()
+    Public Sub CustomKeepsItsSpeedsWhileAPresetResetsThem()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             gauge.AccelerationMethod = MotionType.Custom
@@ -125,7 +125,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L4_BlinkingAlternatesTheLitAndUnlitFace()
+    Public Sub BlinkingAlternatesTheLitAndUnlitFace()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Assert.Equal({Color.Red.ToArgb}, FacesSeen(gauge, 0.5))
@@ -137,7 +137,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L5_FocusReachesCallersAndDrivesTheOutline()
+    Public Sub FocusReachesCallersAndDrivesTheOutline()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim numeric = Find(Of NumericUpDown)(form, "NumericUpDown1")
@@ -157,7 +157,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L5_ClicksOnTheReadoutActAsClicksOnTheGauge()
+    Public Sub ClicksOnTheReadoutActAsClicksOnTheGauge()
         Using form = ShownForm2()
             Dim gauge = Find(Of Unit)(form, "Unit1")
             Dim clicks = 0, doubleClicks = 0
@@ -172,7 +172,7 @@ Public Class UnitTests
     End Sub
 
     <Fact>
-    Public Sub L6_VersionIsTheApplicationsVersion()
+    Public Sub VersionIsTheApplicationsVersion()
         Assert.Equal(RunningAssembly().GetName().Version.ToString, Unit.Version)
     End Sub
 End Class
