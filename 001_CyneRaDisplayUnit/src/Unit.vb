@@ -45,7 +45,7 @@ End Enum
 <DefaultEvent("ValueChanged")> _
 <ToolboxBitmap(GetType(Unit), "toolbox1")> _
 Public Class Unit
-    Dim d As Double
+    Dim direction As Double
     Dim _hasfocus As Boolean = False
     Dim dblTarget As Double = 1
     Dim dblHalfWay As Double
@@ -465,8 +465,8 @@ Public Class Unit
         Dim newvalue As Double = _value
         ' In design mode nothing moves or blinks, so the designer shows a still face.
         If Not Me.DesignMode Then
-            ' d is the direction of the current move: 1 up, -1 down, 0 idle.
-            If d = 0 Then
+            ' The direction of the current move: 1 up, -1 down, 0 idle.
+            If direction = 0 Then
 
             Else
                 ' Preset profiles rescale acceleration every tick, so it compounds. Increasing
@@ -475,7 +475,7 @@ Public Class Unit
                 ' acceleration unchanged.
                 Select Case _accelerationMethod
                     Case MotionType.BellCurve
-                        If d > 0 Then
+                        If direction > 0 Then
                             If _value > dblHalfWay Then
                                 _acceleration *= 0.5
                             Else
@@ -500,15 +500,15 @@ Public Class Unit
                 End Select
 
                 _velocity += _acceleration
-                Select Case d
+                Select Case direction
                     Case Is > 0
                         ' The arrival test adds the speed without the direction sign. On the step
-                        ' that would reach or pass the target, the needle snaps to dblTarget and d
-                        ' returns to 0, which ends the move.
+                        ' that would reach or pass the target, the needle snaps to dblTarget and
+                        ' direction returns to 0, which ends the move.
                         If _value + _velocity < dblTarget Then
-                            newvalue = _value + (_velocity * d)
+                            newvalue = _value + (_velocity * direction)
                         Else
-                            d = 0
+                            direction = 0
                             newvalue = dblTarget
                         End If
                     Case 0
@@ -516,9 +516,9 @@ Public Class Unit
                         ' This mirrors the upward case. The next step would land at or below the
                         ' target, so the needle snaps to it and stops.
                         If _value - _velocity > dblTarget Then
-                            newvalue = _value + (d * _velocity)
+                            newvalue = _value + (direction * _velocity)
                         Else
-                            d = 0
+                            direction = 0
                             newvalue = dblTarget
                         End If
                 End Select
@@ -528,11 +528,11 @@ Public Class Unit
                 ' the bound and stopping keeps the Value setter from raising.
                 If degrees > 120 Then
                     newvalue = _maximum
-                    d = 0
+                    direction = 0
                 End If
                 If degrees < -20 Then
                     newvalue = _minimum
-                    d = 0
+                    direction = 0
                 End If
 
                 ' Going through the property raises ValueChanged on every tick of the move, and
@@ -591,8 +591,8 @@ Public Class Unit
     End Function
     Public Sub AccelerateTo(NewValue As Double)
         If NewValue <> _value Then
-            ' Stopping the timer first keeps a tick from running while d, dblTarget and the
-            ' profile speeds are being reset.
+            ' Stopping the timer first keeps a tick from running while direction, dblTarget and
+            ' the profile speeds are being reset.
             Timer1.Enabled = False
             ' A target outside Minimum..Maximum is ignored without an error and leaves the timer
             ' off, which also halts blinking until a later valid target arrives.
@@ -600,13 +600,13 @@ Public Class Unit
 
             Else
                 If NewValue < _value Then
-                    d = -1
+                    direction = -1
                     If _accelerationMethod = MotionType.BellCurve Then
                         ' This is the midpoint of a downward move: 100 to 40 gives 70.
                         dblHalfWay = _value - ((_value - NewValue) / 2)
                     End If
                 Else
-                    d = 1
+                    direction = 1
                     If _accelerationMethod = MotionType.BellCurve Then
                         dblHalfWay = _value + ((NewValue - _value) / 2)
                     End If
