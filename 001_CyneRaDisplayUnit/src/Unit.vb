@@ -439,9 +439,9 @@ Public Class Unit
             redPen.Dispose()
         End If
 
-        Dim EndRotation As New Pen(Color.Blue, 3)
-        e.Graphics.DrawPath(EndRotation, Path)
-        EndRotation.Dispose()
+        Dim NeedlePen As New Pen(Color.Blue, 3)
+        e.Graphics.DrawPath(NeedlePen, Path)
+        NeedlePen.Dispose()
         Path.Dispose()
         If _hasfocus = True Then
             If _faceType = GaugeFaceType.NewAge Then
