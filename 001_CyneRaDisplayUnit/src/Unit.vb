@@ -431,7 +431,7 @@ Public Class Unit
             Dim startAngle As Integer = CInt(ConvertValues2Degrees(_redlineValue) - 140)
             ' Styles below 3 draw that band. The vertical styles draw only a 10 degree mark at the
             ' start angle.
-            If _redline < 3 Then
+            If _redline < RedlineStyle.ThickVerticalLine Then
                 e.Graphics.DrawArc(redPen, 18, 18, 44, 44, startAngle, -20 - startAngle)
             Else
                 e.Graphics.DrawArc(redPen, 22, 22, 40, 40, startAngle, 10)
