@@ -45,8 +45,7 @@ Public Class Form2
   End Sub
 
   Private Sub CPUUsageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CPUUsageToolStripMenuItem.Click
-    Dim cpuForm As FormCPU = My.Forms.FormCPU
-    cpuForm.Show(Me)
+    FormCPU.Show(Me)
   End Sub
 
   Private Sub Form2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
